@@ -2,12 +2,12 @@ Imports MySql.Data.MySqlClient
 Module INVENTORY
     '==============BOOKS=============================
     Sub allBooks(ByVal dtg As DataGridView)
-        sql = "SELECT  distinct(i.`accessionNumber`) as 'Accession Number',i.`item_id`, `item_title` as 'Title', `item_author` as 'Author',`copyright_yr` AS 'Copyright Year', `copy` as 'Copy', `item_cost` AS 'Cost',statistic as 'Statistic' FROM `items`  i,  `replica_items` r WHERE  i.`accessionNumber` = r.`accessionNumber` AND i.item_id=r.item_id"
+        sql = "SELECT  distinct(i.`accessionNumber`) as 'Accession Number',i.`item_id`, `item_title` as 'Title', `item_author` as 'Author',`copyright_yr` AS 'Copyright Year', `copy` as 'Copy', `item_cost` AS 'Cost',statistic as 'Statistic' FROM `items`  i,  `replica_items` r WHERE  i.`accessionNumber` = r.`accessionNumber` AND i.item_id=r.items_id"
         fillGrid(sql, dtg)
         dtg.Columns(1).Visible = False
     End Sub
     Sub searchAllBooks(ByVal dtg As DataGridView, ByVal txt As TextBox)
-        sql = "SELECT  distinct(i.`accessionNumber`) as 'Accession Number',i.`item_id`, `item_title` as 'Title', `item_author` as 'Author',`copyright_yr` AS 'Copyright Year', `copy` as 'Copy', `item_cost` AS 'Cost',statistic as 'Statistic' FROM `items`  i,  `replica_items` r WHERE  i.`accessionNumber` = r.`accessionNumber` AND i.item_id=r.item_id AND (i.`accessionNumber` LIKE '%" & MySqlHelper.EscapeString(txt.Text) & "%' OR item_title LIKE '%" & MySqlHelper.EscapeString(txt.Text) & "%' OR item_author LIKE '%" & MySqlHelper.EscapeString(txt.Text) & "%')"
+        sql = "SELECT  distinct(i.`accessionNumber`) as 'Accession Number',i.`item_id`, `item_title` as 'Title', `item_author` as 'Author',`copyright_yr` AS 'Copyright Year', `copy` as 'Copy', `item_cost` AS 'Cost',statistic as 'Statistic' FROM `items`  i,  `replica_items` r WHERE  i.`accessionNumber` = r.`accessionNumber` AND i.item_id=r.items_id AND (i.`accessionNumber` LIKE '%" & MySqlHelper.EscapeString(txt.Text) & "%' OR item_title LIKE '%" & MySqlHelper.EscapeString(txt.Text) & "%' OR item_author LIKE '%" & MySqlHelper.EscapeString(txt.Text) & "%')"
         fillGrid(sql, dtg)
         dtg.Columns(1).Visible = False
     End Sub
@@ -45,12 +45,14 @@ Module INVENTORY
         dtg.Columns(0).Visible = False
     End Sub
     Sub Lost(ByVal dtg As DataGridView)
-        sql = ""
+        sql = "SELECT distinct(`borrow_id`),i.`accessionNumber`as 'Accession Number', `item_title` as 'Title', `item_author` as 'Author',`no_copy` AS 'Copy',`dateBorrow` AS 'DATE AND TIME', `purpose` AS 'Purpose' FROM `items`  i, `borrow` b WHERE  i.`accessionNumber`=b.`accessionNumber` AND `status` = 'Lost'"
         fillGrid(sql, dtg)
+        dtg.Columns(0).Visible = False
     End Sub
     Sub Replaced(ByVal dtg As DataGridView)
-        sql = ""
+        sql = "SELECT distinct(`borrow_id`),i.`accessionNumber`as 'Accession Number', `item_title` as 'Title', `item_author` as 'Author',`no_copy` AS 'Copy',`dateBorrow` AS 'DATE AND TIME', `purpose` AS 'Purpose' FROM `items`  i, `borrow` b WHERE  i.`accessionNumber`=b.`accessionNumber` AND `status` = 'Replaced'"
         fillGrid(sql, dtg)
+        dtg.Columns(0).Visible = False
     End Sub
     '=============borrowers============================
     Sub allborrowers(ByVal dtg As DataGridView)

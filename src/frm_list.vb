@@ -27,7 +27,8 @@ Public Class frm_list
             End If
 
 
-            Me.Close()
+            ' Closed after the event: Mono's grid still reads its handle when the handler returns.
+            Me.BeginInvoke(New MethodInvoker(AddressOf Close))
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -40,7 +41,7 @@ Public Class frm_list
         Try
             frm_transaction.cboBorrowerId.Text = dtgListBorrower.CurrentRow.Cells(0).Value
             frm_inventory.txtborrowerID.Text = dtgListBorrower.CurrentRow.Cells(0).Value
-            Me.Close()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Close))
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

@@ -39,7 +39,7 @@ Public Class frmreports
         rdoborrow.Checked = False
         rdoreturn.Checked = False
         ' DateAdd clamps to month end, e.g. Jan 31 becomes Feb 28 or 29.
-        dtp_endDate.Text = DateAdd(DateInterval.Month, 1, Now)
+        dtp_endDate.Value = DateAdd(DateInterval.Month, 1, Now)
     End Sub
 
 

@@ -17,12 +17,16 @@ Module updates
         End Try
         con.Close()
     End Sub
-    Public Sub edit(ByVal sql As String)
+    Public Sub edit(ByVal sql As String, ByVal ParamArray values() As Object)
         con.Open()
         Try
             With cmd
                 .Connection = con
                 .CommandText = sql
+                .Parameters.Clear()
+                For i As Integer = 0 To values.Length - 1
+                    .Parameters.AddWithValue("@p" & i, values(i))
+                Next
             End With
             cmd.ExecuteNonQuery()
         Catch ex As Exception
