@@ -2,8 +2,8 @@ Imports System.Reflection
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-' The tests' own database (see .ci/run), never the program's.
 Module Helpers
+    ' The tests' own database (see .ci/run), never the program's.
     Public Const TestDatabase As String = "server=localhost;user id=library;password=library;database=library_test"
 
     ' The program's default form instances (Form1, frmLogin ...).
@@ -15,7 +15,9 @@ Module Helpers
 
     ' Closes the program's forms, empties the tables and runs the given inserts.
     Sub Reset(ByVal ParamArray inserts() As String)
-        Library_SystemValnotia.My.MySettings.Default.ConnectionString = TestDatabase
+        selects.con = New MySqlConnection(TestDatabase)
+        updates.con = New MySqlConnection(TestDatabase)
+        LoginMod.con = New MySqlConnection(TestDatabase)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
@@ -25,6 +27,8 @@ Module Helpers
         For Each insert In inserts
             Exec(insert)
         Next
+        Closer?.Dispose()
+        Closer = New Timer With {.Interval = 50, .Enabled = True}
     End Sub
 
     Function Exec(ByVal sql As String) As Object
@@ -34,22 +38,23 @@ Module Helpers
         End Using
     End Function
 
-    ' Runs the action, closing each message box that it shows; returns what they said.
+    Private ReadOnly Said As New List(Of String)
+    Private WithEvents Closer As Timer
+
+    ' Closes each message box as a user would, and keeps what it said.
+    Private Sub Closer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Closer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+            Said.Add(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+            f.Close()
+        Next
+    End Sub
+
+    ' Runs the action; returns what its message boxes said.
     Function Answer(ByVal action As Action) As List(Of String)
-        Dim said As New List(Of String)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick,
-            Sub()
-                For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-                    said.Add(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-                    f.Close()
-                Next
-            End Sub
-        timer.Start()
+        Said.Clear()
         action()
         Application.DoEvents()
-        timer.Dispose()
-        Return said
+        Return Said.ToList()
     End Function
 
     ' A library of three books, two borrowers and their loans, returns and penalties.

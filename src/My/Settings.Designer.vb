@@ -44,16 +44,13 @@ Namespace My
             End Get
         End Property
         
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("server=localhost;user id=library;password=library;database=library")>  _
-        Public Property ConnectionString() As String
+        Public ReadOnly Property ConnectionString() As String
             Get
                 Return CType(Me("ConnectionString"),String)
             End Get
-            Set
-                Me("ConnectionString") = value
-            End Set
         End Property
     End Class
 End Namespace
