@@ -1,5 +1,11 @@
 Public Class frm_list
 
+    ' Opens the list on the given tab (books or borrowers).
+    Public Sub ShowTab(ByVal page As TabPage)
+        TabControl1.SelectedTab = page
+        Show()
+    End Sub
+
     Private Sub dtgListBooks_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtgListBooks.DoubleClick
         Try
 
