@@ -63,7 +63,7 @@ Module LoginMod
                 MsgBox("Account does not exist!", MsgBoxStyle.Exclamation)
             End If
         Catch ex As Exception
-            MsgBox("Account does not exist!", MsgBoxStyle.Exclamation)
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
         da.Dispose()

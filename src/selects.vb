@@ -7,32 +7,35 @@ Module selects
     Public dt As New DataTable
     Public ds As New DataSet
     Public Sub save_or_update(ByVal sql As String, ByVal add As String, ByVal edit As String)
-        con.Open()
-        With cmd
-            .Connection = con
-            .CommandText = sql
-        End With
-        dt = New DataTable
-        da = New MySqlDataAdapter(sql, con)
-        da.Fill(dt)
-        con.Close()
-        If dt.Rows.Count() > 0 Then
+        Try
             con.Open()
             With cmd
                 .Connection = con
-                .CommandText = edit
-                cmd.ExecuteNonQuery()
+                .CommandText = sql
             End With
+            dt = New DataTable
+            da = New MySqlDataAdapter(sql, con)
+            da.Fill(dt)
             con.Close()
-        Else
-            con.Open()
-            With cmd
-                .Connection = con
-                .CommandText = add
-                cmd.ExecuteNonQuery()
-            End With
-        End If
-        con.Close()
+            If dt.Rows.Count() > 0 Then
+                con.Open()
+                With cmd
+                    .Connection = con
+                    .CommandText = edit
+                    cmd.ExecuteNonQuery()
+                End With
+                con.Close()
+            Else
+                con.Open()
+                With cmd
+                    .Connection = con
+                    .CommandText = add
+                    cmd.ExecuteNonQuery()
+                End With
+            End If
+        Finally
+            con.Close()
+        End Try
     End Sub
 
     Public Sub select_navigation(ByVal sql As String)
@@ -47,9 +50,10 @@ Module selects
             dt = New DataTable
             da.Fill(dt)
             da.Dispose()
-            con.Close()
         Catch ex As Exception
             MsgBox(ex.Message & " select_navigation procedures in the selects modules.", MsgBoxStyle.Information)
+        Finally
+            con.Close()
         End Try
     End Sub
     '--Fill Combo box
@@ -69,9 +73,10 @@ Module selects
                 .DisplayMember = value
             End With
             da.Dispose()
-            con.Close()
         Catch ex As Exception
             MsgBox(ex.Message & " fillCombo procedures in the selects modules.", MsgBoxStyle.Information)
+        Finally
+            con.Close()
         End Try
     End Sub
     '-End fill in the combo box
@@ -99,9 +104,10 @@ Module selects
                 End With
             Next
             da.Dispose()
-            con.Close()
         Catch ex As Exception
             MsgBox(ex.Message & " fillListView procedures in the selects modules.", MsgBoxStyle.Information)
+        Finally
+            con.Close()
         End Try
     End Sub
     '--end of fillin the listview
@@ -118,9 +124,10 @@ Module selects
             da.Fill(dt)
             dtg.DataSource = dt
             da.Dispose()
-            con.Close()
         Catch ex As Exception
             MsgBox(ex.Message & " fillGrid procedures in the selects modules.", MsgBoxStyle.Information)
+        Finally
+            con.Close()
         End Try
     End Sub
 
@@ -138,9 +145,10 @@ Module selects
             da.Fill(dt)
             txt.Text = dt.Rows(0).Item(0)
             da.Dispose()
-            con.Close()
         Catch ex As Exception
             MsgBox(ex.Message & " filltxtAuto procedures in the selects modules.", MsgBoxStyle.Information)
+        Finally
+            con.Close()
         End Try
     End Sub
     Public Sub fillSpecifictxt(ByVal sql As String)
@@ -154,9 +162,10 @@ Module selects
             dt = New DataTable
             da.Fill(dt)
             da.Dispose()
-            con.Close()
         Catch ex As Exception
             MsgBox(ex.Message & " fillSpecifictxt procedures in the selects modules.", MsgBoxStyle.Information)
+        Finally
+            con.Close()
         End Try
     End Sub
     '--autosugest
@@ -175,9 +184,10 @@ Module selects
                 txt.AutoCompleteCustomSource.Add(row(0).ToString)
             Next
             da.Dispose()
-            con.Close()
         Catch ex As Exception
             MsgBox(ex.Message & " auto_sugest in the select modules")
+        Finally
+            con.Close()
         End Try
     End Sub
     '--Display Report in Crystal Reports

@@ -58,6 +58,21 @@ Public Class ModuleTests
     End Sub
 
     <Fact>
+    Public Sub AFailedQueryLeavesTheConnectionClosedForTheNextOne()
+        Reset("INSERT INTO borrowers (borrower_id, fname, lname) VALUES ('B-1', 'Juan', 'Cruz')")
+        Assert.Throws(Of MySqlException)(Sub() save_or_update("SELECT * FROM borrowers WHERE borrower_id = 'B-2'", "INSERT INTO borrowers (borrower_id, fname, lname) VALUES ('B-1', 'X', 'X')", ""))
+        Dim box As New TextBox
+        Dim said = Answer(Sub()
+                              select_navigation("SELECT * FROM nowhere")
+                              fillListView("SELECT fname FROM borrowers", New ListView)
+                              filltxtAuto("SELECT fname FROM borrowers WHERE borrower_id = 'B-2'", box)
+                              filltxtAuto("SELECT fname FROM borrowers", box)
+                          End Sub)
+        Assert.Equal(3, said.Count)
+        Assert.Equal("Juan", box.Text)
+    End Sub
+
+    <Fact>
     Public Sub AFailingStatementInIncrementOrEditShowsTheModulesMessage()
         Reset()
         Dim said = Answer(Sub()
