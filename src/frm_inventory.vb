@@ -37,7 +37,7 @@ Public Class frm_inventory
     End Sub
 
     Private Sub btnlistBorrower_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnlistBorrower.Click
-        frm_list.ShowTab(frm_list.TabPage2)
+        frm_list.ShowTab(frm_list.tabBorrowers)
     End Sub
 
     Private Sub btnlistRep_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnlistRep.Click
@@ -50,7 +50,7 @@ Public Class frm_inventory
 
     ' frm_list tells the two lists apart by their column count: 8 for the replica rows, 9 for the books.
     Private Sub listBooks(ByVal query As String)
-        frm_list.ShowTab(frm_list.TabPage1)
+        frm_list.ShowTab(frm_list.tabBooks)
         fillGrid(query, frm_list.dtgListBooks)
         frm_list.dtgListBooks.Columns(0).Visible = False
     End Sub

@@ -23,25 +23,25 @@ Partial Class frm_list
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.TabControl1 = New System.Windows.Forms.TabControl()
-        Me.TabPage1 = New System.Windows.Forms.TabPage()
+        Me.tabBooks = New System.Windows.Forms.TabPage()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.txtSearch = New System.Windows.Forms.TextBox()
         Me.dtgListBooks = New System.Windows.Forms.DataGridView()
-        Me.TabPage2 = New System.Windows.Forms.TabPage()
+        Me.tabBorrowers = New System.Windows.Forms.TabPage()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.txtSearchBorrower = New System.Windows.Forms.TextBox()
         Me.dtgListBorrower = New System.Windows.Forms.DataGridView()
         Me.TabControl1.SuspendLayout()
-        Me.TabPage1.SuspendLayout()
+        Me.tabBooks.SuspendLayout()
         CType(Me.dtgListBooks, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.TabPage2.SuspendLayout()
+        Me.tabBorrowers.SuspendLayout()
         CType(Me.dtgListBorrower, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'TabControl1
         '
-        Me.TabControl1.Controls.Add(Me.TabPage1)
-        Me.TabControl1.Controls.Add(Me.TabPage2)
+        Me.TabControl1.Controls.Add(Me.tabBooks)
+        Me.TabControl1.Controls.Add(Me.tabBorrowers)
         Me.TabControl1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TabControl1.Location = New System.Drawing.Point(0, 0)
         Me.TabControl1.Name = "TabControl1"
@@ -49,18 +49,18 @@ Partial Class frm_list
         Me.TabControl1.Size = New System.Drawing.Size(564, 357)
         Me.TabControl1.TabIndex = 0
         '
-        'TabPage1
+        'tabBooks
         '
-        Me.TabPage1.Controls.Add(Me.Label1)
-        Me.TabPage1.Controls.Add(Me.txtSearch)
-        Me.TabPage1.Controls.Add(Me.dtgListBooks)
-        Me.TabPage1.Location = New System.Drawing.Point(4, 22)
-        Me.TabPage1.Name = "TabPage1"
-        Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabPage1.Size = New System.Drawing.Size(556, 331)
-        Me.TabPage1.TabIndex = 0
-        Me.TabPage1.Text = "List Of Books"
-        Me.TabPage1.UseVisualStyleBackColor = True
+        Me.tabBooks.Controls.Add(Me.Label1)
+        Me.tabBooks.Controls.Add(Me.txtSearch)
+        Me.tabBooks.Controls.Add(Me.dtgListBooks)
+        Me.tabBooks.Location = New System.Drawing.Point(4, 22)
+        Me.tabBooks.Name = "tabBooks"
+        Me.tabBooks.Padding = New System.Windows.Forms.Padding(3)
+        Me.tabBooks.Size = New System.Drawing.Size(556, 331)
+        Me.tabBooks.TabIndex = 0
+        Me.tabBooks.Text = "List Of Books"
+        Me.tabBooks.UseVisualStyleBackColor = True
         '
         'Label1
         '
@@ -94,18 +94,18 @@ Partial Class frm_list
         Me.dtgListBooks.Size = New System.Drawing.Size(544, 287)
         Me.dtgListBooks.TabIndex = 0
         '
-        'TabPage2
+        'tabBorrowers
         '
-        Me.TabPage2.Controls.Add(Me.Label2)
-        Me.TabPage2.Controls.Add(Me.TextBox1)
-        Me.TabPage2.Controls.Add(Me.dtgListBorrower)
-        Me.TabPage2.Location = New System.Drawing.Point(4, 22)
-        Me.TabPage2.Name = "TabPage2"
-        Me.TabPage2.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabPage2.Size = New System.Drawing.Size(556, 331)
-        Me.TabPage2.TabIndex = 1
-        Me.TabPage2.Text = "List Of borrower"
-        Me.TabPage2.UseVisualStyleBackColor = True
+        Me.tabBorrowers.Controls.Add(Me.Label2)
+        Me.tabBorrowers.Controls.Add(Me.txtSearchBorrower)
+        Me.tabBorrowers.Controls.Add(Me.dtgListBorrower)
+        Me.tabBorrowers.Location = New System.Drawing.Point(4, 22)
+        Me.tabBorrowers.Name = "tabBorrowers"
+        Me.tabBorrowers.Padding = New System.Windows.Forms.Padding(3)
+        Me.tabBorrowers.Size = New System.Drawing.Size(556, 331)
+        Me.tabBorrowers.TabIndex = 1
+        Me.tabBorrowers.Text = "List Of borrower"
+        Me.tabBorrowers.UseVisualStyleBackColor = True
         '
         'Label2
         '
@@ -116,12 +116,12 @@ Partial Class frm_list
         Me.Label2.TabIndex = 4
         Me.Label2.Text = "Search :"
         '
-        'TextBox1
+        'txtSearchBorrower
         '
-        Me.TextBox1.Location = New System.Drawing.Point(357, 305)
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(193, 20)
-        Me.TextBox1.TabIndex = 3
+        Me.txtSearchBorrower.Location = New System.Drawing.Point(357, 305)
+        Me.txtSearchBorrower.Name = "txtSearchBorrower"
+        Me.txtSearchBorrower.Size = New System.Drawing.Size(193, 20)
+        Me.txtSearchBorrower.TabIndex = 3
         '
         'dtgListBorrower
         '
@@ -152,22 +152,22 @@ Partial Class frm_list
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "frm_list"
         Me.TabControl1.ResumeLayout(False)
-        Me.TabPage1.ResumeLayout(False)
-        Me.TabPage1.PerformLayout()
+        Me.tabBooks.ResumeLayout(False)
+        Me.tabBooks.PerformLayout()
         CType(Me.dtgListBooks, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.TabPage2.ResumeLayout(False)
-        Me.TabPage2.PerformLayout()
+        Me.tabBorrowers.ResumeLayout(False)
+        Me.tabBorrowers.PerformLayout()
         CType(Me.dtgListBorrower, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
-    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
-    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents tabBooks As System.Windows.Forms.TabPage
+    Friend WithEvents tabBorrowers As System.Windows.Forms.TabPage
     Friend WithEvents dtgListBooks As System.Windows.Forms.DataGridView
     Friend WithEvents dtgListBorrower As System.Windows.Forms.DataGridView
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents txtSearch As System.Windows.Forms.TextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSearchBorrower As System.Windows.Forms.TextBox
 End Class

@@ -67,9 +67,9 @@ Public Class frm_list
         End Try
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
+    Private Sub txtSearchBorrower_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSearchBorrower.TextChanged
         Try
-            Dim search As String = MySql.Data.MySqlClient.MySqlHelper.EscapeString(TextBox1.Text)
+            Dim search As String = MySql.Data.MySqlClient.MySqlHelper.EscapeString(txtSearchBorrower.Text)
             selects.fillGrid("SELECT `borrower_id` as 'Id', concat(`lname` , ', ' ,`fname`) as 'Name',address as 'Address',sex as 'Gender' FROM borrowers where borrower_id LIKE '%" & search & "%' or  lname LIKE '%" & search & "%' or fname LIKE '%" & search & "%'", dtgListBorrower)
 
         Catch ex As Exception

@@ -6,11 +6,11 @@ Public Class frm_transaction
     End Sub
 
     Private Sub btnlistBorrower_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnlistBorrower.Click
-        frm_list.ShowTab(frm_list.TabPage2)
+        frm_list.ShowTab(frm_list.tabBorrowers)
     End Sub
 
     Private Sub btnlistBooks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnlistBooks.Click
-        frm_list.ShowTab(frm_list.TabPage1)
+        frm_list.ShowTab(frm_list.tabBooks)
     End Sub
 
     Private Sub btnborrow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnborrow.Click

@@ -60,7 +60,7 @@ Public Class InventoryTests
     Public Sub ABorrowerPickedInTheListFiltersTheBorrowersView()
         Dim inventory = Open("Borrowers")
         inventory.btnlistBorrower.PerformClick()
-        Forms.frm_list.TextBox1.Text = "Juan"
+        Forms.frm_list.txtSearchBorrower.Text = "Juan"
         DoubleClick(Forms.frm_list.dtgListBorrower, "B-1")
         Assert.Equal("Juan Cruz", Helpers.Column(inventory.dtginventory, "Name"))
     End Sub

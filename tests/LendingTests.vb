@@ -9,12 +9,12 @@ Public Class LendingTests
     <Fact>
     Public Sub ASearchNarrowsTheBooksAndTheBorrowersLists()
         Dim list = OpenList(Forms.frm_transaction.btnlistBooks)
-        Assert.Same(list.TabPage1, list.TabControl1.SelectedTab)
+        Assert.Same(list.tabBooks, list.TabControl1.SelectedTab)
         list.txtSearch.Text = "Rizal"
         Assert.Equal("A-001,A-002", Column(list.dtgListBooks, "Accession#"))
         list.txtSearch.Text = "Laura"
         Assert.Equal("B-001", Column(list.dtgListBooks, "Accession#"))
-        list.TextBox1.Text = "Santos"
+        list.txtSearchBorrower.Text = "Santos"
         Assert.Equal("B-2", Column(list.dtgListBorrower, "Id"))
     End Sub
 
@@ -33,8 +33,8 @@ Public Class LendingTests
     <Fact>
     Public Sub DoubleClickingABorrowerFillsBothForms()
         Dim list = OpenList(Forms.frm_transaction.btnlistBorrower)
-        Assert.Same(list.TabPage2, list.TabControl1.SelectedTab)
-        list.TextBox1.Text = "Maria"
+        Assert.Same(list.tabBorrowers, list.TabControl1.SelectedTab)
+        list.txtSearchBorrower.Text = "Maria"
         DoubleClick(list.dtgListBorrower, "B-2")
         Assert.Equal("B-2", Forms.frm_transaction.cboBorrowerId.Text)
         Assert.Equal("B-2", Forms.frm_inventory.txtborrowerID.Text)
