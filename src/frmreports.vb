@@ -22,12 +22,12 @@ Public Class frmreports
         options.Focus()
     End Sub
 
-    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdo_weekly.CheckedChanged, rdo_weekly.Click
+    Private Sub rdo_weekly_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdo_weekly.CheckedChanged, rdo_weekly.Click
         options.Show()
         options.Focus()
     End Sub
 
-    Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdo_Monthly.CheckedChanged, rdo_Monthly.Click
+    Private Sub rdo_Monthly_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdo_Monthly.CheckedChanged, rdo_Monthly.Click
         options.Show()
         options.Focus()
     End Sub
