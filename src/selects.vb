@@ -201,9 +201,8 @@ Module selects
             ds = New DataSet
             da = New MySqlDataAdapter(sql, con)
             da.Fill(ds)
-            Dim path As String = rptname
             Dim RptNew As New CrystalDecisions.CrystalReports.Engine.ReportDocument
-            Dim newPath As String = Application.StartupPath & "\reports\" & path & ".rpt"
+            Dim newPath As String = Application.StartupPath & "\reports\" & rptname & ".rpt"
 
             With RptNew
                 .Load(newPath)

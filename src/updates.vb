@@ -1,9 +1,7 @@
 Imports MySql.Data.MySqlClient
 Module updates
-    Dim result As String
     Public con As MySqlConnection = connection.strConnection
     Dim cmd As New MySqlCommand
-    Dim da As New MySqlDataAdapter
     Public Sub increment(ByVal sql As String)
         con.Open()
         Try
